@@ -1,0 +1,43 @@
+''' <summary>
+''' Constellation Object info.
+''' </summary>
+Public Class ConstObjectList
+    Property source As String
+    Property nbr As String
+    Property type As String
+    Property magnitude As String
+    Property raHr As Integer
+    Property raMins As Integer
+    Property decDegs As Integer
+    Property decMins As Integer
+    Property raStr As String
+    Property decStr As String
+    Property notes As String
+    Property ra As Single
+    Property dec As Single
+
+    Public Sub New(psource As String, pnbr As String, ptype As String, pmagnitude As String,
+                   praHr As Integer, praMins As Integer, pdecDeg As Integer, pdecMIns As Integer, pnotes As String)
+        source = psource
+        nbr = pnbr
+        type = ptype
+        magnitude = pmagnitude
+        raHr = praHr
+        raMins = praMins
+        decDegs = pdecDeg
+        decMins = pdecMIns
+        notes = pnotes
+        ' Format "00" pads to two digits, so 5h 7m gives "05:07" and -5 degrees gives "-05".
+        raStr = Format(praHr, "00") + ":" + Format(praMins, "00")
+        decStr = Format(pdecDeg, "00") + ":" + Format(pdecMIns, "00")
+        ' Negative degrees already print their minus sign, so only zero or positive degrees get
+        ' "+".
+        If pdecDeg >= 0 Then
+            decStr = "+" + decStr
+        End If
+        ' Seconds are passed as 0, so ra and dec keep whole-minute precision only.
+        HMStoDecimal(praHr, praMins, 0, ra)
+        HMStoDecimal(pdecDeg, pdecMIns, 0, dec)
+    End Sub
+
+End Class

@@ -1,0 +1,7 @@
+Namespace DataSetCTableAdapters
+Public Class imagesTableAdapter
+    Public Sub New()
+    End Sub
+End Class
+
+End Namespace

@@ -1,0 +1,36 @@
+Public Class Help
+  
+    Public Sub DisplayHelp()
+
+        Try
+            ' InvokePlanisphereHelp reports its own errors through On Error, so this Catch only
+            ' sees what escapes that handler.
+            InvokePlanisphereHelp()
+        Catch ex As Exception
+            messaging.UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
+        End Try
+
+    End Sub
+
+    Public Sub InvokeGarvaTiaWebSite()
+
+        On Error GoTo L0
+        ' A failure to start the process is reported by UtlErr and not rethrown to the caller.
+        Process.Start("www.starchartmaker.example", 1)
+        Exit Sub
+
+L0:     messaging.UtlErr(Err.Description, "InvokeGarvaTiaWebSite")
+        Exit Sub
+    End Sub
+
+    Public Sub InvokePlanisphereHelp()
+
+        On Error GoTo L0
+        Process.Start("www.starchartmaker.example/onlineHelp/AWBplanispherev100", 1)
+        Exit Sub
+
+L0:     messaging.UtlErr(Err.Description, "InvokePlanisphereHelp")
+        Exit Sub
+    End Sub
+
+End Class
