@@ -33,11 +33,11 @@ Public Class ObjectDescription
             i = pObjSub
             Select Case pObject
                 Case objectDescType.BestObject
-                    sObject = "Best: " & bestObjects.Item(i).Name
-                    sObject = sObject & ", Desc: " & bestObjects.Item(i).desc
-                    decimalToHMS(bestObjects.Item(i).Ra, d, m)
+                    sObject = "Best: " & bestObjects(i).Name
+                    sObject = sObject & ", Desc: " & bestObjects(i).desc
+                    decimalToHMS(bestObjects(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
-                    decimalToHMS(bestObjects.Item(i).Dec, d, m)
+                    decimalToHMS(bestObjects(i).Dec, d, m)
                     ' A negative d already prints its minus through ToString("00"), so "+" is
                     ' added only for zero or positive degrees.
                     If d < 0 Then sign = "" Else sign = "+"
@@ -75,25 +75,25 @@ Public Class ObjectDescription
                     If d < 0 Then sign = "" Else sign = "+"
                     sDec = sign & d.ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.NGC
-                    sObject = NGC.pos(i).no.ToString
+                    sObject = globalVars.NGC.pos(i).no.ToString
                     ' An empty type, or a zero Diam or Magnitude, is treated as unknown and shown
                     ' as "?".
-                    If NGC.pos(i).Typ <> "" Then
-                        sObject = sObject & ", Type: " & NGC.pos(i).Typ
+                    If globalVars.NGC.pos(i).Typ <> "" Then
+                        sObject = sObject & ", Type: " & globalVars.NGC.pos(i).Typ
                     Else : sObject = sObject & ", Type: ? "
                     End If
-                    If NGC.pos(i).Diam <> 0 Then
-                        sObject = sObject & ", Diam: " & NGC.pos(i).Diam.ToString("#0.0")
+                    If globalVars.NGC.pos(i).Diam <> 0 Then
+                        sObject = sObject & ", Diam: " & globalVars.NGC.pos(i).Diam.ToString("#0.0")
                     Else : sObject = sObject & ", Diam: ?"
                     End If
-                    If NGC.pos(i).Magnitude <> 0 Then
-                        sObject = sObject & ", Mag: " & NGC.pos(i).Magnitude.ToString("#0.0")
+                    If globalVars.NGC.pos(i).Magnitude <> 0 Then
+                        sObject = sObject & ", Mag: " & globalVars.NGC.pos(i).Magnitude.ToString("#0.0")
                     Else : sObject = sObject & ", Mag: ?"
                     End If
-                    sObject = sObject & ",  Desc: " & NGC.pos(i).desc
-                    decimalToHMS(NGC.pos(i).Ra, d, m)
+                    sObject = sObject & ",  Desc: " & globalVars.NGC.pos(i).desc
+                    decimalToHMS(globalVars.NGC.pos(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
-                    decimalToHMS(NGC.pos(i).Dec, d, m)
+                    decimalToHMS(globalVars.NGC.pos(i).Dec, d, m)
                     If d < 0 Then sign = "" Else sign = "+"
                     sDec = sign & d.ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.Planet

@@ -215,7 +215,7 @@ Public Class calculatiions
         End If
     End Sub
 
-    Public Shared Sub decimalToHMS(ByVal pDec As Double, ByRef pHr As Integer, ByRef pMin As Integer, ByRef pSec As Double)
+    Public Shared Sub decimalToHMS(ByVal pDec As Double, ByRef pHr As Integer, ByRef pMin As Integer, Optional ByRef pSec As Double = 0)
         'decimal to pHr, pMin, pSec conversion.
         Dim pCoordSign As Integer
         Dim pTmpSum, pTS As Double

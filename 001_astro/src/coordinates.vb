@@ -1,0 +1,2 @@
+Public Class coordinates
+End Class

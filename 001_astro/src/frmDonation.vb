@@ -1,0 +1,3 @@
+Public Class frmDonation
+    Inherits Form
+End Class

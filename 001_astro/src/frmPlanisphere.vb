@@ -1,0 +1,3 @@
+Public Class frmPlanisphere
+    Inherits Form
+End Class

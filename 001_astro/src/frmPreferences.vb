@@ -1,0 +1,3 @@
+Public Class frmPreferences
+    Inherits Form
+End Class

@@ -1,0 +1,5 @@
+Public Class moon
+    Public Sub CalcMoonData(ByVal pYear As Int16, ByVal pMonth As Int16, ByVal pDay As Int16, ByVal pHour As Double, ByRef pPhase As Double, ByRef pUT As Double, ByRef pJD As Double, ByRef pRiseUT As String, ByRef pSetUT As String, ByRef pRiseLocal As String, ByRef pSetLocal As String, ByRef pAzRise As Single, ByRef pAzSet As Single, ByRef pRet As Int16)
+        Throw New NotImplementedException()
+    End Sub
+End Class

@@ -1,0 +1,2 @@
+Public Class planetsCalc
+End Class
