@@ -471,7 +471,7 @@ End Module
 
             'String readable coordinates
             Me.raStr = Format(praHrs, "00") & ":" & Format(praMins, "00")
-            Me.decStr = Format(pdecDegs, "00") & ":" & Format(pdecMins, "00")
+            Me.decStr = Format(pdecDegs, "00") & ":" & Format(Math.Abs(pdecMins), "00")
 
             'Decimal values for sorting
             calculatiions.HMStoDecimal(praHrs, praMins, 0, Me.ra)

@@ -29,7 +29,7 @@ Public Class ConstObjectList
         notes = pnotes
         ' Format "00" pads to two digits, so 5h 7m gives "05:07" and -5 degrees gives "-05".
         raStr = Format(praHr, "00") + ":" + Format(praMins, "00")
-        decStr = Format(pdecDeg, "00") + ":" + Format(pdecMIns, "00")
+        decStr = Format(pdecDeg, "00") + ":" + Format(Math.Abs(pdecMIns), "00")
         ' Negative degrees already print their minus sign, so only zero or positive degrees get
         ' "+".
         If pdecDeg >= 0 Then

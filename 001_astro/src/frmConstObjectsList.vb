@@ -77,9 +77,8 @@ Public Class frmConstObjectsList
         Try
             ' Detach the previous result before the columns are rebuilt and the new list is bound.
             grdDataGrid2.DataSource = Nothing
-            ' Text is the displayed name (DisplayMember "name"), not the "code" value, so the
-            ' lookup receives the constellation name.
-            Dim plist = GetAllConstObjects(cbConstList.Text, chkShowObjectMessier.Checked, chkShowObjectCaldwell.Checked, chkShowObjectNGC.Checked,
+            ' SelectedValue is the constellation's code (ValueMember "code"), which the queries match.
+            Dim plist = GetAllConstObjects(cbConstList.SelectedValue, chkShowObjectMessier.Checked, chkShowObjectCaldwell.Checked, chkShowObjectNGC.Checked,
                                            chkShowBrightStars.Checked)
             initReadOnlyDataViewGrid(grdDataGrid2, True)
 
