@@ -124,7 +124,7 @@ Public Class calculatiions
     Public Sub ConvertToGMT(ByVal pUserealtime As String, ByVal Pdate As String, ByVal Ptime As String, ByVal Ptz As Integer, ByVal pedate As Boolean, ByRef pGMTHour As Double, ByRef pGMTMinute As Double, ByRef pGMTMonth As Double, ByRef pGMTDay As Double, ByRef pGMTYear As Double, ByRef pnd As Boolean, ByRef pD As Boolean)
 
         'so if we imagine that we are on the first of January 2013 and a time of 3 am
-        'if we have a ptz of +1 then we add 1 to the hours so our hours now equal 4 am
+        'if we have a ptz of +1 (east of Greenwich) then we take 1 from the hours so our hours now equal 2 am
         Dim D As Double = 0
         pnd = False
         pD = False
@@ -148,8 +148,8 @@ Public Class calculatiions
             pGMTHour = Date.Now.Hour
             pGMTMinute = Date.Now.Minute
         End If
-        If Ptz > 0 Then
-            pGMTHour = pGMTHour + Ptz
+        If Ptz < 0 Then
+            pGMTHour = pGMTHour - Ptz
             If pGMTHour >= 24 Then
                 'more than 24 so new day
                 pGMTHour = pGMTHour - 24
@@ -159,17 +159,17 @@ Public Class calculatiions
                 D = D + 1
                 pnd = True
                 'convert to month, day and year
-                CalcCalendarDate(D, CInt(pGMTYear), CInt(pGMTMonth), CDbl(pGMTDay))
+                CalcCalendarDate(D, pGMTYear, pGMTMonth, pGMTDay)
             End If
         End If
-        If Ptz < 0 Then
+        If Ptz > 0 Then
             pGMTHour = pGMTHour - Ptz
             If pGMTHour < 0 Then
                 pGMTHour = pGMTHour + 24
                 CalcJulian(pGMTDay, pGMTMonth, pGMTYear, D, "Y")
                 D = D - 1
                 pD = True
-                CalcCalendarDate(D, CInt(pGMTYear), CInt(pGMTMonth), CDbl(pGMTDay))
+                CalcCalendarDate(D, pGMTYear, pGMTMonth, pGMTDay)
             End If
         End If
         ' The day gains the time as a fraction: 14:30 on day 5 gives 5 + 14.5/24 = 5.6041666.

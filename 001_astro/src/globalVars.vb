@@ -112,8 +112,8 @@ Public Class globalVars
         Dim longitudeMins As Integer
         Dim Ds As Short
         Dim Tz As Short
-        Dim Gp As Double ' Geodetic Latitude, pu radians +N
-        Dim Gl As Double ' E longitude in radians
+        Dim Gp As Double ' Geodetic Latitude, decimal degrees +N
+        Dim Gl As Double ' E longitude in decimal degrees
         Dim HomeFolder As String
         Dim Colour_ChartBackgroundColour As System.Drawing.Color
         Dim Colour_ChartConstShapesColour As System.Drawing.Color
