@@ -38,18 +38,18 @@ Public Class ObjectDescription
                     decimalToHMS(bestObjects(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(bestObjects(i).Dec, d, m)
-                    ' A negative d already prints its minus through ToString("00"), so "+" is
-                    ' added only for zero or positive degrees.
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    ' The sign is taken from the declination, not from d, which is 0 for a
+                    ' declination between -1 and 0 degrees.
+                    If bestObjects(i).Dec < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.Caldwell
                     sObject = "C" & caldwell(i).no.ToString
                     sObject = sObject & ",  " & caldwell(i).desc
                     decimalToHMS(caldwell(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(caldwell(i).Dec, d, m)
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    If caldwell(i).Dec < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.LX200Star
                     If LX200Stars(i).align Then
                         sObject = "LX200 Align Star "
@@ -64,16 +64,16 @@ Public Class ObjectDescription
                     decimalToHMS(LX200Stars(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(LX200Stars(i).Dec, d, m)
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    If LX200Stars(i).Dec < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.Messier
                     sObject = "M" & messier(i).no.ToString
                     sObject = sObject & ",  " & messier(i).desc
                     decimalToHMS(messier(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(messier(i).Dec, d, m)
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    If messier(i).Dec < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.NGC
                     sObject = globalVars.NGC.pos(i).no.ToString
                     ' An empty type, or a zero Diam or Magnitude, is treated as unknown and shown
@@ -94,8 +94,8 @@ Public Class ObjectDescription
                     decimalToHMS(globalVars.NGC.pos(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(globalVars.NGC.pos(i).Dec, d, m)
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    If globalVars.NGC.pos(i).Dec < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.Planet
                     sObject = planetData.pname(i)
                     ' "##.0" drops the leading zero, so 0.5 shows as ".5"; "##0" shows phase as a
@@ -106,8 +106,8 @@ Public Class ObjectDescription
                     decimalToHMS(planetData.Ra(i), d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(planetData.Dec(i), d, m)
-                    If d < 0 Then sign = "" Else sign = "+"
-                    sDec = sign & d.ToString("00") & ":" & m.ToString("00")
+                    If planetData.Dec(i) < 0 Then sign = "-" Else sign = "+"
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.Star
                     If stars.pos(i).Name = "" Then
                         sObject = "Star Mag: " & Math.Round(stars.pos(i).MagVisual, 1).ToString
@@ -120,10 +120,9 @@ Public Class ObjectDescription
                     decimalToHMS(stars.pos(i).Ra, d, m)
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(stars.pos(i).Dec, d, m)
-                    ' Star records carry their sign in DecSign, so "+" comes from that field
+                    ' Star records carry their sign in DecSign, so the sign comes from that field
                     ' instead of from d.
-                    sDec = d.ToString("00") & ":" & m.ToString("00")
-                    If stars.pos(i).DecSign = "+" Then sDec = "+" & sDec
+                    sDec = stars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 Case objectDescType.VarStar
                     If variableStars.pos(i).Name = "" Then
                         sObject = "Variable Star Mag: " & Math.Round(variableStars.pos(i).MagVisual, 1).ToString & " to " & Math.Round(variableStars.pos(i).MagVisualMax, 1).ToString
@@ -137,8 +136,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(variableStars.pos(i).Dec, d, m)
                     ' Same rule as stars: the sign comes from DecSign, not from d.
-                    sDec = d.ToString("00") & ":" & m.ToString("00")
-                    If variableStars.pos(i).DecSign = "+" Then sDec = "+" & sDec
+                    sDec = variableStars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
                 ' Every enum member has its own case, so this runs only for a value outside the
                 ' enum.
                 Case Else

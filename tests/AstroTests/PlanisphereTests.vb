@@ -120,7 +120,7 @@ Public Class PlanisphereTests
     End Function
 
     ''' <summary>
-    ''' Rigel: RA 05h 14m 32s, Dec -08 12' 06". NGC 1747 (open cluster in Dorado): RA 4h 55.2m,
+    ''' Mintaka: RA 05h 32m 00s, Dec -00 17' 57" (a degree part of 0 still carries the minus). NGC 1747 (open cluster in Dorado): RA 4h 55.2m,
     ''' Dec -67 11'.
     ''' </summary>
     <Fact>
@@ -128,10 +128,10 @@ Public Class PlanisphereTests
         Dim d As New ObjectDescription
         Dim f As New frmPlanisphere
         f.LoadCatalogues()
-        Dim i As Integer = Array.FindIndex(globalVars.stars.pos, Function(s) s.Name = "Rigel")
+        Dim i As Integer = Array.FindIndex(globalVars.stars.pos, Function(s) s.Name = "Mintaka")
         d.SetDescription(ObjectDescription.objectDescType.Star, i)
-        Assert.StartsWith("Star: Rigel, Mag: ", d.description)
-        Assert.Equal({"05:14", "-08:12"}, {d.ra, d.dec})
+        Assert.StartsWith("Star: Mintaka, Mag: ", d.description)
+        Assert.Equal({"05:32", "-00:17"}, {d.ra, d.dec})
 
         Dim saved() As globalVars.stAllNGCPositions = globalVars.NGC.pos
         Try
