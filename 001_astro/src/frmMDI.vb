@@ -205,7 +205,7 @@ Public Class frmMDI
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
     End Sub
-    Private Sub DrawGradiantBackgroundImage()
+    Public Sub DrawGradiantBackgroundImage()
         '****************************************************************************
         'Purpose: Set up background of Parent MDI only gradually from blue to black
         '****************************************************************************
@@ -276,7 +276,9 @@ Public Class frmMDI
 
             ' Next Sun rise/set or calm
             ' ~~~~~~~~~~~~~~~~~~~~~~~~~
-            If RegGlobals.PrefTimeDisplay = "U" Then
+            If mMsgStr <> "" Then
+                ' The Sun does not rise or does not set today: the message says which.
+            ElseIf RegGlobals.PrefTimeDisplay = "U" Then
                 decimalToHMS(mSunRiseSet.sunRiseUT, Hrs, Mins, Secs)
                 mMsgStr = Hrs.ToString("00") & ":" & Mins.ToString("00")
 

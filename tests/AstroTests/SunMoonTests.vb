@@ -38,6 +38,9 @@ Public Class SunMoonTests
         SetPlace(70, 0, 0, 0)
         s.CalcSunRiseSet(#6/21/2024#, 90.8333, msg)
         Assert.Equal("The Sun does not set on this day", msg)
+        ' The status bar shows the message, not times.
+        astro.My.MyProject.Forms.frmMDI.ShowMDITodaysSunAndMoon(#6/21/2024#)
+        Assert.Equal("Todays Sun rise & set: The Sun does not set on this day", astro.My.MyProject.Forms.frmMDI.sbStatusBar_sunRiseSet.Text)
         s.CalcSunRiseSet(#12/21/2024#, 90.8333, msg)
         Assert.Equal("The Sun does not rise on this day", msg)
     End Sub
