@@ -15,11 +15,6 @@ Public Class frmPreferences
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            ' Mono's settings provider saves a setting not assigned since it was loaded as an empty
-            ' value; assigning each its own value makes Save write them all.
-            For Each mValue As System.Configuration.SettingsPropertyValue In My.Settings.PropertyValues
-                mValue.PropertyValue = mValue.PropertyValue
-            Next
             My.Settings.Save()
             InitGlobals()                                       ' Globals from the saved settings
             frmMDI.ShowMDITodaysSunAndMoon(Today)
