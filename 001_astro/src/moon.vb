@@ -71,21 +71,11 @@ Public Class moon
     ''' The Moon's right ascension (hours) and declination (degrees) at a Julian day (UT).
     ''' </summary>
     Public Sub MoonRaDec(ByVal pJD As Double, ByRef pRa As Double, ByRef pDec As Double)
-        Dim mLp, mD, mM, mMp, mF, mEcc, mArg, mCoef, mLon, mLat, mEps As Double
+        Dim mLp, mD, mM, mMp, mF, mEcc, mLon, mLat, mEps As Double
         Dim mT As Double = (pJD - 2451545.0) / 36525
         fundamentals(pJD, mLp, mD, mM, mMp, mF, mEcc)
-        mLon = 0 : mLat = 0
-        For i As Integer = 0 To LonTerms.GetUpperBound(0)
-            mArg = LonTerms(i, 0) * mD + LonTerms(i, 1) * mM + LonTerms(i, 2) * mMp + LonTerms(i, 3) * mF
-            ' Terms in the Sun's anomaly shrink with the eccentricity of the Earth's orbit
-            mCoef = LonTerms(i, 4) * mEcc ^ Math.Abs(LonTerms(i, 1))
-            mLon += mCoef * Math.Sin(mArg)
-        Next
-        For i As Integer = 0 To LatTerms.GetUpperBound(0)
-            mArg = LatTerms(i, 0) * mD + LatTerms(i, 1) * mM + LatTerms(i, 2) * mMp + LatTerms(i, 3) * mF
-            mCoef = LatTerms(i, 4) * mEcc ^ Math.Abs(LatTerms(i, 1))
-            mLat += mCoef * Math.Sin(mArg)
-        Next
+        mLon = seriesSum(LonTerms, mD, mM, mMp, mF, mEcc)
+        mLat = seriesSum(LatTerms, mD, mM, mMp, mF, mEcc)
         ' Ecliptic longitude and latitude of date, in radians
         mLon = mLp + mLon / 1000000.0 * D2R
         mLat = (mLat / 1000000.0 - 0.002235 * Math.Sin(mLp)) * D2R
@@ -95,6 +85,16 @@ Public Class moon
         If pRa < 0 Then pRa += 24
         pDec = Math.Asin(Math.Sin(mLat) * Math.Cos(mEps) + Math.Cos(mLat) * Math.Sin(mEps) * Math.Sin(mLon)) / D2R
     End Sub
+
+    ''' <summary>
+    ''' The sum of a series' terms, in millionths of a degree, at the fundamental arguments.
+    ''' </summary>
+    Private Function seriesSum(ByVal pTerms As Integer(,), ByVal pD As Double, ByVal pM As Double, ByVal pMp As Double, ByVal pF As Double, ByVal pEcc As Double) As Double
+        For i As Integer = 0 To pTerms.GetUpperBound(0)
+            ' Terms in the Sun's anomaly shrink with the eccentricity of the Earth's orbit
+            seriesSum += pTerms(i, 4) * pEcc ^ Math.Abs(pTerms(i, 1)) * Math.Sin(pTerms(i, 0) * pD + pTerms(i, 1) * pM + pTerms(i, 2) * pMp + pTerms(i, 3) * pF)
+        Next
+    End Function
 
     ''' <summary>
     ''' Mean longitude, elongation, the Sun's and the Moon's mean anomalies and argument of latitude
