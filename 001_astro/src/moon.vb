@@ -28,8 +28,8 @@ Public Class moon
 
     ''' <summary>
     ''' For the UT date: the phase (percent of the disc lit), pUT (= pHour) and pJD at the UT hour
-    ''' pHour; the first rise and set that day as "hh:mm" in UT and local time (blank when there is
-    ''' none) and the azimuths, in degrees, of rise and set. pRet is not set.
+    ''' pHour. For the local day of that date: the first rise and set as "hh:mm" in UT and local time
+    ''' (blank when there is none) and the azimuths, in degrees, of rise and set. pRet is not set.
     ''' </summary>
     Public Sub CalcMoonData(ByVal pYear As Int16, ByVal pMonth As Int16, ByVal pDay As Int16, ByVal pHour As Double, ByRef pPhase As Double, ByRef pUT As Double, ByRef pJD As Double, ByRef pRiseUT As String, ByRef pSetUT As String, ByRef pRiseLocal As String, ByRef pSetLocal As String, ByRef pAzRise As Single, ByRef pAzSet As Single, ByRef pRet As Int16)
         Dim mJD0 As Double = New coordinates().JulianDay(pYear, pMonth, pDay)
@@ -45,8 +45,10 @@ Public Class moon
              0.658 * Math.Sin(2 * mD) - 0.214 * Math.Sin(2 * mMp) - 0.11 * Math.Sin(mD)
         pPhase = (1 + Math.Cos(mI * D2R)) / 2 * 100
 
-        ' Hourly steps through the UT day; a change of sign is bisected to about a second
+        ' Hourly steps through the local day (from 0h local, that is 0h UT less the offset); a
+        ' change of sign is bisected to about a second
         pRiseUT = "" : pSetUT = "" : pRiseLocal = "" : pSetLocal = ""
+        mJD0 -= mOffset / 24
         mPrev = altitude(mJD0, mAz) - RiseAltitude
         For h As Integer = 1 To 24
             mNow = altitude(mJD0 + h / 24, mAz) - RiseAltitude
@@ -58,9 +60,9 @@ Public Class moon
                 Next
                 altitude(mJD0 + mMid / 24, mAz)
                 If mPrev < 0 And pRiseUT = "" Then
-                    pRiseUT = hhmm(mMid) : pRiseLocal = hhmm(mMid + mOffset) : pAzRise = mAz
+                    pRiseUT = hhmm(mMid - mOffset) : pRiseLocal = hhmm(mMid) : pAzRise = mAz
                 ElseIf mPrev >= 0 And pSetUT = "" Then
-                    pSetUT = hhmm(mMid) : pSetLocal = hhmm(mMid + mOffset) : pAzSet = mAz
+                    pSetUT = hhmm(mMid - mOffset) : pSetLocal = hhmm(mMid) : pAzSet = mAz
                 End If
             End If
             mPrev = mNow

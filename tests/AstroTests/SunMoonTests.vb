@@ -52,18 +52,28 @@ Public Class SunMoonTests
         Dim azRise, azSet As Single
         Dim ret As Int16
         Dim m As New moon
-        ' Full moon 2024-01-25 17:54 UT. At Tokyo (zone 9) the Moon rose at 07:20:04 UT, azimuth
-        ' 58.8, and set at 22:17:40 UT, azimuth 298.7, which is 07:17 the next morning local (oracle).
+        ' Full moon 2024-01-25 17:54 UT. On Tokyo's (zone 9) local day the Moon set at 21:39:27 UT on
+        ' the 24th (06:39 local), azimuth 302.6, and rose at 07:20:04 UT (16:20 local), azimuth 58.8 (oracle).
         SetPlace(35.6762, 139.6503, 9, 0)
         m.CalcMoonData(2024, 1, 25, 17.9, phase, ut, jd, riseUT, setUT, riseLocal, setLocal, azRise, azSet, ret)
         Assert.InRange(phase, 99.0, 100.0)
         Assert.Equal(2460334.5 + 17.9 / 24, jd, 6)
         Assert.InRange(Mins(riseUT), 7 * 60 + 18, 7 * 60 + 22)
-        Assert.InRange(Mins(setUT), 22 * 60 + 16, 22 * 60 + 20)
+        Assert.InRange(Mins(setUT), 21 * 60 + 37, 21 * 60 + 41)
         Assert.InRange(Mins(riseLocal), 16 * 60 + 18, 16 * 60 + 22)
-        Assert.InRange(Mins(setLocal), 7 * 60 + 16, 7 * 60 + 20)
+        Assert.InRange(Mins(setLocal), 6 * 60 + 37, 6 * 60 + 41)
         Assert.Equal(58.8, azRise, 0.5)
-        Assert.Equal(298.7, azSet, 0.5)
+        Assert.Equal(302.6, azSet, 0.5)
+        ' New York (zone -5), 2026-12-15: rise 16:16:44 UT (11:16 local), azimuth 101.0; set 03:47:12 UT
+        ' on the 16th (22:47 local), azimuth 262.6 (oracle).
+        SetPlace(40.7128, -74.006, -5, 0)
+        m.CalcMoonData(2026, 12, 15, 0, phase, ut, jd, riseUT, setUT, riseLocal, setLocal, azRise, azSet, ret)
+        Assert.InRange(Mins(riseUT), 16 * 60 + 14, 16 * 60 + 19)
+        Assert.InRange(Mins(setUT), 3 * 60 + 45, 3 * 60 + 50)
+        Assert.InRange(Mins(riseLocal), 11 * 60 + 14, 11 * 60 + 19)
+        Assert.InRange(Mins(setLocal), 22 * 60 + 45, 22 * 60 + 50)
+        Assert.Equal(101.0, azRise, 0.5)
+        Assert.Equal(262.6, azSet, 0.5)
     End Sub
 
     <Fact>
