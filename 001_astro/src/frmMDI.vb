@@ -364,8 +364,9 @@ Public Class frmMDI
     Public Sub RestablishMDILogo()
         ' Restore logo panel if no child forms open.
         Try
-            ' One open form means only this MDI parent is left.
-            If Application.OpenForms.Count = 1 Then LogoPanel.Visible = True
+            ' One shown form means only this MDI parent is left. Mono's hidden "Printing" status
+            ' form stays open after a print or a preview, so only shown forms count.
+            If Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible) = 1 Then LogoPanel.Visible = True
 
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
@@ -470,7 +471,11 @@ Public Class frmMDI
         Try
             If GetFormImageForPrinting() Then
                 prtPreview.Document = pd
+                Dim mController As PrintController = pd.PrintController
                 prtPreview.ShowDialog()
+                ' Mono's preview leaves its own controller on the document, and a later Print would
+                ' then render into a preview: put the old one back, as .NET does.
+                pd.PrintController = mController
             End If
 
         Catch ex As Exception
@@ -528,9 +533,9 @@ Public Class frmMDI
 
         Try
 
-            ' The MDI parent is itself one open form, so more than one means another form is open.
-            ' The image is taken from the active MDI child.
-            If Application.OpenForms.Count > 1 Then
+            ' The MDI parent is itself one shown form, so more than one means another form is shown
+            ' (Mono's hidden "Printing" form does not count). The image is taken from the active MDI child.
+            If Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible) > 1 Then
                 ' Create an instance of an object.
                 frm = Me.ActiveMdiChild
                 g1 = frm.CreateGraphics()
