@@ -364,14 +364,21 @@ Public Class frmMDI
     Public Sub RestablishMDILogo()
         ' Restore logo panel if no child forms open.
         Try
-            ' One shown form means only this MDI parent is left. Mono's hidden "Printing" status
-            ' form stays open after a print or a preview, so only shown forms count.
-            If Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible) = 1 Then LogoPanel.Visible = True
+            ' One shown form means only this MDI parent is left.
+            If ShownFormCount() = 1 Then LogoPanel.Visible = True
 
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The open forms that are shown. Mono's hidden "Printing" status form stays open after a
+    ''' print or a preview, so it is not counted.
+    ''' </summary>
+    Private Function ShownFormCount() As Integer
+        Return Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible)
+    End Function
 
     Private Sub frmMDI_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
@@ -533,9 +540,9 @@ Public Class frmMDI
 
         Try
 
-            ' The MDI parent is itself one shown form, so more than one means another form is shown
-            ' (Mono's hidden "Printing" form does not count). The image is taken from the active MDI child.
-            If Application.OpenForms.Cast(Of Form).Count(Function(f) f.Visible) > 1 Then
+            ' The MDI parent is itself one shown form, so more than one means another form is shown.
+            ' The image is taken from the active MDI child.
+            If ShownFormCount() > 1 Then
                 ' Create an instance of an object.
                 frm = Me.ActiveMdiChild
                 g1 = frm.CreateGraphics()

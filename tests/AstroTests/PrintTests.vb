@@ -21,13 +21,17 @@ Public Class PrintTests
                                         If TypeOf f Is PrintPreviewDialog Then f.Close() Else If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick()
                                     Next
                                 End Sub
+        ' A second for the windows to paint before the screen is copied
+        Dim mSettle As Action = Sub()
+                                   For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                               End Sub
         Try
             mMDI.Show()
             mMDI.mo_const_visible.PerformClick()
-            For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+            mSettle()
             mTimer.Start()
             mMDI.mnuPrintPrintPreview.PerformClick()
-            For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+            mSettle()
             mMDI.mnuPrintPrint.PerformClick()
             mTimer.Stop()
 
