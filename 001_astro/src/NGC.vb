@@ -235,11 +235,11 @@ Public Class NGC
         ' 0 means the description had no comma, so the tokens are only space-separated.
         lastWord = UBound(words)
 
-        ' Removes one leading space from each comma-separated part. Each part must be non-empty,
-        ' because Substring(0, 1) needs at least one character.
+        ' Removes one leading space from each comma-separated part. An empty part, from a
+        ' trailing or doubled comma, stays empty.
         If UBound(words) > 0 Then
             For ix = 0 To UBound(words)
-                If words.ElementAt(ix).Substring(0, 1) = " " Then words(ix) = Mid(words(ix), 2)
+                If Left(words(ix), 1) = " " Then words(ix) = Mid(words(ix), 2)
             Next
         End If
 
@@ -259,8 +259,8 @@ Public Class NGC
 
             ' A comma part with no spaces is one token followed by ", ". A part with several words
             ' becomes one token per word with " " between them, so its comma is not carried over.
-            ' Empty words from repeated spaces are skipped.
-            If UBound(subwords) = 0 Then
+            ' Empty words, from repeated spaces or an empty comma part, are skipped.
+            If UBound(subwords) = 0 And words(ix) <> "" Then
                 decodes(j, 0) = words(ix)
                 If lastWord = 0 Then
                     decodes(j, 1) = " "

@@ -110,6 +110,11 @@ Public Class PlanisphereTests
         n.GetNGCDecodes("PL", typeText, "B, L, mE 60°, vgbM", descText)
         Assert.Equal("planetary nebula", typeText)
         Assert.Equal("bright, large, much elongated 60° very gradually brighter middle", Tidy(descText))
+        ' Empty parts, from doubled or trailing commas or doubled spaces, are skipped.
+        n.GetNGCDecodes("GX", typeText, "vF,, S,", descText)
+        Assert.Equal("very faint, small", Tidy(descText))
+        n.GetNGCDecodes("GX", typeText, "vF  S", descText)
+        Assert.Equal("very faint small", Tidy(descText))
     End Sub
 
     ''' <summary>
