@@ -481,9 +481,11 @@ End Module
             ' setter after the call.
             calculatiions.HMStoDecimal(pdecDegs, pdecMins, 0, Me.dec)
 
-            'Enhance String coordinates with sign
+            'Enhance String coordinates with sign (negative degrees print their own)
             If Me.dec >= 0 Then
                 Me.decStr = "+" & Me.decStr
+            ElseIf pdecDegs = 0 Then
+                Me.decStr = "-" & Me.decStr
             End If
 
         End Sub

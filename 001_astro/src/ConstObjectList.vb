@@ -30,10 +30,10 @@ Public Class ConstObjectList
         ' Format "00" pads to two digits, so 5h 7m gives "05:07" and -5 degrees gives "-05".
         raStr = Format(praHr, "00") + ":" + Format(praMins, "00")
         decStr = Format(pdecDeg, "00") + ":" + Format(Math.Abs(pdecMIns), "00")
-        ' Negative degrees already print their minus sign, so only zero or positive degrees get
-        ' "+".
+        ' Negative degrees already print their minus sign. Zero or positive degrees get "+", or
+        ' "-" where the minutes carry the sign (between -1 and 0 degrees).
         If pdecDeg >= 0 Then
-            decStr = "+" + decStr
+            decStr = If(pdecMIns < 0, "-", "+") + decStr
         End If
         ' Seconds are passed as 0, so ra and dec keep whole-minute precision only.
         HMStoDecimal(praHr, praMins, 0, ra)

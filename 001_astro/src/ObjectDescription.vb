@@ -39,9 +39,9 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(bestObjects(i).Dec, d, m)
                     ' The sign is taken from the declination, not from d, which is 0 for a
-                    ' declination between -1 and 0 degrees.
+                    ' declination between -1 and 0 degrees; d and m are shown unsigned.
                     If bestObjects(i).Dec < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.Caldwell
                     sObject = "C" & caldwell(i).no.ToString
                     sObject = sObject & ",  " & caldwell(i).desc
@@ -49,7 +49,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(caldwell(i).Dec, d, m)
                     If caldwell(i).Dec < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.LX200Star
                     If LX200Stars(i).align Then
                         sObject = "LX200 Align Star "
@@ -65,7 +65,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(LX200Stars(i).Dec, d, m)
                     If LX200Stars(i).Dec < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.Messier
                     sObject = "M" & messier(i).no.ToString
                     sObject = sObject & ",  " & messier(i).desc
@@ -73,7 +73,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(messier(i).Dec, d, m)
                     If messier(i).Dec < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.NGC
                     sObject = globalVars.NGC.pos(i).no.ToString
                     ' An empty type, or a zero Diam or Magnitude, is treated as unknown and shown
@@ -95,7 +95,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(globalVars.NGC.pos(i).Dec, d, m)
                     If globalVars.NGC.pos(i).Dec < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.Planet
                     sObject = planetData.pname(i)
                     ' "##.0" drops the leading zero, so 0.5 shows as ".5"; "##0" shows phase as a
@@ -107,7 +107,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(planetData.Dec(i), d, m)
                     If planetData.Dec(i) < 0 Then sign = "-" Else sign = "+"
-                    sDec = sign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = sign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.Star
                     If stars.pos(i).Name = "" Then
                         sObject = "Star Mag: " & Math.Round(stars.pos(i).MagVisual, 1).ToString
@@ -122,7 +122,7 @@ Public Class ObjectDescription
                     decimalToHMS(stars.pos(i).Dec, d, m)
                     ' Star records carry their sign in DecSign, so the sign comes from that field
                     ' instead of from d.
-                    sDec = stars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = stars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 Case objectDescType.VarStar
                     If variableStars.pos(i).Name = "" Then
                         sObject = "Variable Star Mag: " & Math.Round(variableStars.pos(i).MagVisual, 1).ToString & " to " & Math.Round(variableStars.pos(i).MagVisualMax, 1).ToString
@@ -136,7 +136,7 @@ Public Class ObjectDescription
                     sRa = d.ToString("00") & ":" & m.ToString("00")
                     decimalToHMS(variableStars.pos(i).Dec, d, m)
                     ' Same rule as stars: the sign comes from DecSign, not from d.
-                    sDec = variableStars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & m.ToString("00")
+                    sDec = variableStars.pos(i).DecSign & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")
                 ' Every enum member has its own case, so this runs only for a value outside the
                 ' enum.
                 Case Else

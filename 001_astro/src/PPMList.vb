@@ -41,10 +41,13 @@ Public Class PPMList
         decimalToHMS(dec, decDegs, decMins)
         ' Format "00" on a Single rounds, so 7.6 minutes shows as "08".
         raStr = Format(raHrs, "00") + ":" + Format(raMins, "00")
-        decStr = Format(decDegs, "00") + ":" + Format(decMins, "00")
-        ' The sign is taken from dec itself, so zero or positive values get "+".
+        decStr = Format(decDegs, "00") + ":" + Format(Math.Abs(decMins), "00")
+        ' The sign is taken from dec itself, so zero or positive values get "+". Negative degrees
+        ' print their own minus; between -1 and 0 degrees it is added here.
         If dec >= 0 Then
             decStr = "+" + decStr
+        ElseIf decDegs = 0 Then
+            decStr = "-" + decStr
         End If
     End Sub
 

@@ -228,8 +228,11 @@ Public Class calculatiions
         pMin = Int(pTS)
         ' Seconds are truncated to hundredths. For example, 2.5125 gives 2 h, 30 min and 45.00 s.
         pSec = Int(((pTS - pMin) * 6000)) / 100
-        'correct for sign
+        'correct for sign: it goes on the hours, or on the first part after them that is not 0, so
+        '-0.5 gives 0 h -30 min, as HMStoDecimal reads it back
         pHr = pHr * pCoordSign
+        If pHr = 0 Then pMin = pMin * pCoordSign
+        If pHr = 0 And pMin = 0 Then pSec = pSec * pCoordSign
 
     End Sub
 

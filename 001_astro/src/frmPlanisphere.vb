@@ -530,7 +530,7 @@ Public Class frmPlanisphere
                 decimalToHMS(mDec, d, m)
                 ChartObjects.Add(New gAllChartObjectPositions With {.Xpos = mXPos, .YPos = mYPos, .type = objectTYpe.planet, .code = "Moon", _
                     .description = "Moon, Phase: " & mPhase.ToString("##0") & "%", .RA = mRaText, _
-                    .Dec = If(mDec < 0, "-", "+") & Math.Abs(d).ToString("00") & ":" & m.ToString("00")})
+                    .Dec = If(mDec < 0, "-", "+") & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")})
             End If
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)

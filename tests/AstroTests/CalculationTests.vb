@@ -21,6 +21,9 @@ Public Class CalculationTests
         Assert.Equal(45.0, s, 2)
         calculatiions.decimalToHMS(-5.75, h, m, s)
         Assert.Equal({-5, 45}, {h, m})
+        ' With 0 hours the sign goes on the minutes, as HMStoDecimal reads it back.
+        calculatiions.decimalToHMS(-0.5, h, m, s)
+        Assert.Equal({0, -30}, {h, m})
         ' Stored just under a whole minute, the value still gives that minute.
         calculatiions.decimalToHMS(10.0 + 14.0 / 60 - 0.0000001, h, m, s)
         Assert.Equal({10, 14}, {h, m})

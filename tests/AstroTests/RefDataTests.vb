@@ -38,6 +38,9 @@ Public Class RefDataTests
             Dim i = Cells(f.grdDataGrid2, "starname").IndexOf("Betelgeuse")
             Assert.Equal("05:55", Cells(f.grdDataGrid2, "rastr")(i))
             Assert.Equal("+07:24", Cells(f.grdDataGrid2, "dec")(i))
+            ' Mintaka, at -0 17', keeps its minus.
+            i = Cells(f.grdDataGrid2, "starname").IndexOf("Mintaka")
+            Assert.Equal("-00:17", Cells(f.grdDataGrid2, "dec")(i))
         End Using
     End Sub
 
@@ -54,6 +57,11 @@ Public Class RefDataTests
             Assert.DoesNotContain("Messier 31", rows)
             Assert.Contains("NGC NGC 1976", rows)
             Assert.Contains("Bright Star Beta", rows)
+
+            ' Messier 2, at -0 49', keeps its minus.
+            f.cbConstList.SelectedValue = "Aqr"
+            f.b_find.PerformClick()
+            Assert.Equal("-00:49", CStr(f.grdDataGrid2.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("nbr").Value = "2").Cells("decstr").Value))
 
             ' With no catalogue ticked the grid is empty.
             f.chkShowBrightStars.Checked = False
