@@ -73,8 +73,10 @@ Module ResourceGlobals
     Private Function getApplicationPath() As String
         Dim folder As String
         folder = My.Application.Info.DirectoryPath
-        ' Every "\bin" in the path is removed, so "C:\App\bin" gives "C:\App".
-        folder = Replace(folder, "\bin", "")
+        ' The path is cut at its last "bin" folder, so "C:\App\bin" and "C:\App\bin\Debug" give
+        ' "C:\App", and "C:\binaries" stays as it is.
+        Dim binAt As Integer = InStrRev(folder & "\", "\bin\")
+        If binAt > 0 Then folder = Left(folder, binAt - 1)
         Return folder
     End Function
 End Module

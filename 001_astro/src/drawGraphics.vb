@@ -27,6 +27,7 @@ Public Class drawGraphics
         Else
             g.DrawString(str, pFont, aBrush, x, y)
         End If
+        aBrush.Dispose()
         g.Dispose()
     End Sub
 
@@ -43,6 +44,7 @@ Public Class drawGraphics
         g = Graphics.FromImage(bmp)
         Dim drawPen = New Pen(colour, pLineWidth)
         g.DrawRectangle(drawPen, x, y, width, height)
+        drawPen.Dispose()
         g.Dispose()
     End Sub
 
@@ -51,6 +53,7 @@ Public Class drawGraphics
         g = Graphics.FromImage(bmp)
         Dim drawPen = New Pen(colour, pLineWidth)
         g.DrawPolygon(drawPen, lpoints)
+        drawPen.Dispose()
         g.Dispose()
     End Sub
 
@@ -98,6 +101,7 @@ Public Class drawGraphics
         ' DrawEllipse takes a bounding box, so the centre is turned into its top-left corner.
         ' Radius 5 at 100,100 gives a box at 95,95 of size 10 by 10.
         g.DrawEllipse(drawPen, xc - radius, yc - radius, radius * 2, radius * 2)
+        drawPen.Dispose()
         g.Dispose()
     End Sub
 
@@ -105,6 +109,7 @@ Public Class drawGraphics
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim aBrush As New SolidBrush(colour)
         g.FillEllipse(aBrush, xc - radius, yc - radius, radius * 2, radius * 2)
+        aBrush.Dispose()
         g.Dispose()
     End Sub
 
@@ -117,6 +122,7 @@ Public Class drawGraphics
         g = Graphics.FromImage(bmp)
         Dim drawPen As Pen = New Pen(colour)
         g.DrawEllipse(drawPen, xc, yc, width, height)
+        drawPen.Dispose()
         g.Dispose()
     End Sub
 
@@ -124,6 +130,7 @@ Public Class drawGraphics
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim aBrush As New SolidBrush(colour)
         g.FillEllipse(aBrush, xc, yc, width, height)
+        aBrush.Dispose()
         g.Dispose()
     End Sub
 

@@ -532,10 +532,10 @@ Public Class frmMDI
         Dim hdcSrc As IntPtr
 
         Dim frm As Form
-        Dim g1 As Graphics
+        Dim g1 As Graphics = Nothing
         Dim borderWidthWindow As Int32
         Dim titleBarHeightWindow As Int32
-        Dim g2 As Graphics
+        Dim g2 As Graphics = Nothing
         Dim bordersWidth As Int32
 
         Try
@@ -550,7 +550,8 @@ Public Class frmMDI
                 ' Variable to hold the size of the form.
                 Dim formSize As Size = frm.Size
 
-                ' Create an instance of a Bitmap image.
+                ' Create an instance of a Bitmap image, in place of the last print's.
+                If prtFormImage IsNot Nothing Then prtFormImage.Dispose()
                 prtFormImage = New Bitmap(formSize.Width, formSize.Height, g1)
 
                 ' Get a Graphics object from Bitmap object.
@@ -591,6 +592,10 @@ Public Class frmMDI
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
             Return False
+        Finally
+            ' On every path, so an error leaves none held (in .NET, Dispose also releases a held DC).
+            If g1 IsNot Nothing Then g1.Dispose()
+            If g2 IsNot Nothing Then g2.Dispose()
         End Try
     End Function
 
