@@ -26,6 +26,9 @@ Public Class frmConstObjectsList
         ' Fills the list before the form is shown. ClearBeforeFill is set, so the table is emptied
         ' first and its rows are not added twice.
         Me.ConstellationsTableAdapter.Fill(Me.DataSetC.constellations)
+        ' Mono leaves the list unselected after the fill, though it shows the first name; .NET
+        ' selects the binding's current row, as here.
+        cbConstList.SelectedIndex = ConstellationsBindingSource.Position
         Try
             frmMDI.utlCenterForm(Me, True)
         Catch ex As Exception

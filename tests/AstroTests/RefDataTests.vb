@@ -48,6 +48,9 @@ Public Class RefDataTests
     Public Sub ObjectsByConstellation_FindsThePickedConstellationsObjects()
         Using f As New frmConstObjectsList
             f.Show()
+            ' Find at once searches the constellation shown first, Andromeda.
+            f.b_find.PerformClick()
+            Assert.Contains(f.grdDataGrid2.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("nbr").Value = "31")
             f.cbConstList.SelectedValue = "Ori"
             f.chkShowBrightStars.Checked = True
             f.chkShowObjectNGC.Checked = True
