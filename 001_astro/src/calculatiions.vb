@@ -1,22 +1,22 @@
 Public Class calculatiions
     Public Function CalcDegrees(ByVal W As Double) As Double
-        ' This factor agrees with 180/pi to about seven significant digits.
-        CalcDegrees = W * 57.295780181884766
+        ' RADS agrees with 180/pi to about seven significant digits.
+        CalcDegrees = W * RADS
     End Function
 
     Public Function CalcRadians(ByVal X As Double) As Double
-        ' This factor agrees with pi/180 to about seven significant digits.
-        CalcRadians = X * 0.01745329238474369
+        ' DEGS agrees with pi/180 to about seven significant digits.
+        CalcRadians = X * DEGS
     End Function
 
     Public Function RadsToDegrees(ByVal pw As Double) As Double
         'returns Degrees from Radians
-        Return pw * 57.295780181884766
+        Return pw * RADS
     End Function
 
     Public Function DegreesToRads(ByVal pw As Double) As Double
         'returns Radians from Degrees
-        Return pw * 0.01745329238474369
+        Return pw * DEGS
     End Function
 
     Public Function FNI(ByVal pw As Double) As Double
