@@ -199,7 +199,6 @@ Public Class NGC
         Dim ix As Byte
         Dim jx As Byte
         Dim kx As Byte
-        Dim w As Integer
         Dim tempstring As String
         Dim found As Boolean
         ' Holds at most 101 tokens. Column 0 is the token and column 1 is the separator written

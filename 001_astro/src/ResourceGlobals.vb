@@ -5,9 +5,6 @@ Module ResourceGlobals
     ''' its earlier value, and the rest still load.
     ''' </summary>
     Function InitGlobals() As Boolean
-        Dim a, dir As String
-        a = ""
-        dir = ""
         ' Use app.config file instead of .ini file
         ' See: Right Click Project | Properties | Settings
         On Error Resume Next

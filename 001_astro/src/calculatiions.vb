@@ -60,14 +60,13 @@ Public Class calculatiions
         'Calculates the Julian day number coresponding to the date
         'passed as integers:  day, month, and year.  A negative year
         'value represents a BC date to be converted.
-        Dim pA, pY2K, pJD4, pGreg, JDZ As Object
-        Dim pFlag0, pFlagC As Integer
+        Dim pA, pY2K, pJD4, pGreg As Object
+        Dim pFlag0 As Integer
         Dim pTmp As Double
         Dim pM, pD, pY As Object
         pD = pJday
         pFlag0 = 0
         pDJD = 0
-        JDZ = 0
         ' "N" returns with pDJD already set to 0.
         If pClearFlag = "N" Then
             'no need to calculate
@@ -77,7 +76,6 @@ Public Class calculatiions
         pM = pjmonth
         pY = pjyear
         pY2K = 0
-        pFlagC = 1
 
         'Adjust BC year
         If pY < 0 Then pY = pY + 1
@@ -113,8 +111,6 @@ Public Class calculatiions
         ' Julian date minus 2415020. For 1 January 2000: -13 + 36109 + 428 + 1 - 0.5 = 36524.5,
         ' which matches JD 2451544.5.
         pDJD = pY2K + pJD4 + pGreg + pD - 0.5
-        'julian date
-        JDZ = pDJD + 2415020
     End Sub
 
     ''' <summary>

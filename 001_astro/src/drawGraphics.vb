@@ -139,8 +139,7 @@ Public Class drawGraphics
         ms.Write(pBytes, 0, pBytes.Length)
         ' GDI+ needs the stream to stay open for the life of the image, so ms is left undisposed
         ' here. True turns on embedded colour management.
-        Dim img As Image = Image.FromStream(ms, True)
-        Return img
+        Return Image.FromStream(ms, True)
     End Function
 
 End Class

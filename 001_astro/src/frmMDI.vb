@@ -27,10 +27,9 @@ Public Class frmMDI
 
     Private Sub mo_help_help_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mo_help_help.Click
         Try
-            Dim strHelp As String = My.Settings.HelpFileName
             ' Process.Start opens the file with its associated application. A missing file or
             ' association lands in the catch, which shows the path.
-            System.Diagnostics.Process.Start(strHelp)
+            System.Diagnostics.Process.Start(My.Settings.HelpFileName)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message + ". Could not show the pdf file " + My.Settings.HelpFileName, "Unexpected Error")
@@ -176,7 +175,7 @@ Public Class frmMDI
             InitGlobals()                       ' Initialize all global variables.
 
             ' Show todays rise/set times for sun/moon in the status bar
-            Dim ret As Integer = ShowMDITodaysSunAndMoon(Today)
+            ShowMDITodaysSunAndMoon(Today)
 
             ' Time-LongLat-TZ-DS in the status bar
             ShowMDILocationTimeConfig()
