@@ -74,12 +74,12 @@ Module BASPopulateLists
             ' Appending "" turns a DBNull field into an empty string, so name and remarks may be
             ' NULL. Every other column here is cast directly and throws InvalidCastException if it
             ' is NULL.
-            mBrightesStarlist = New BrightestStarsList(CType(mDRow("name") & "", String), _
+            mBrightesStarlist = New BrightestStarsList(mDRow("name") & "", _
                                                         CType(mDRow("const_code"), String), _
                                                         CType(mDRow("V"), Single), _
                                                         CType(mDRow("letter"), String), _
                                                         CType(mDRow("spectral_type"), String), _
-                                                        CType(mDRow("remarks") & "", String), _
+                                                        mDRow("remarks") & "", _
                                                         CType(mDRow("ra_hr"), Integer), _
                                                         CType(mDRow("ra_mins"), Single), _
                                                         CType(mDRow("dec_degs"), Integer), _
@@ -120,15 +120,15 @@ Module BASPopulateLists
 
             ' All the text columns go through & "" and may be NULL. vmag, ra and dec are cast
             ' directly and must hold values.
-            mPPMList = New PPMList(CType(mDRow("id") & "", String), _
+            mPPMList = New PPMList(mDRow("id") & "", _
                                     CType(mDRow("vmag"), Single), _
-                                    CType(mDRow("spectral_type") & "", String), _
+                                    mDRow("spectral_type") & "", _
                                     CType(mDRow("ra"), Single), _
                                     CType(mDRow("dec"), Single), _
-                                    CType(mDRow("sao_nbr") & "", String), _
-                                    CType(mDRow("notes") & "", String), _
-                                    CType(mDRow("class") & "", String), _
-                                    CType(mDRow("star_name") & "", String))
+                                    mDRow("sao_nbr") & "", _
+                                    mDRow("notes") & "", _
+                                    mDRow("class") & "", _
+                                    mDRow("star_name") & "")
             mListofPPMStars.Add(mPPMList)
 
         Next
