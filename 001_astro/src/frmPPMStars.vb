@@ -43,7 +43,7 @@ L0:
 
     Private Sub PopulateGrid()
         Try
-            Dim ColCount As Integer
+            Dim colIndex As Integer
             fieldValidation.utlChangeCursor(0)
 
             grdDataGrid2.DataSource = Nothing
@@ -52,30 +52,28 @@ L0:
 
             Call BasDataGridUtils.initReadOnlyDataViewGrid(grdDataGrid2, True)
 
-            ' Columns.Add returns the index of the new column, so ColCount holds that index rather
-            ' than a count.
-            ColCount = grdDataGrid2.Columns.Add("id", "ID")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "id"
+            colIndex = grdDataGrid2.Columns.Add("id", "ID")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "id"
 
-            ColCount = grdDataGrid2.Columns.Add("vmag", "Mag")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "vmag"
+            colIndex = grdDataGrid2.Columns.Add("vmag", "Mag")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "vmag"
 
-            ColCount = grdDataGrid2.Columns.Add("spectraltype", "Spectral Type")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "spectraltype"
+            colIndex = grdDataGrid2.Columns.Add("spectraltype", "Spectral Type")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "spectraltype"
 
-            ColCount = grdDataGrid2.Columns.Add("rastr", "RA")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "rastr"
+            colIndex = grdDataGrid2.Columns.Add("rastr", "RA")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "rastr"
 
-            ColCount = grdDataGrid2.Columns.Add("dec", "Dec")
+            colIndex = grdDataGrid2.Columns.Add("dec", "Dec")
             ' The column is named "dec" but binds to the "decstr" property, so lookups by name
             ' must use "dec".
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "decstr"
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "decstr"
 
-            ColCount = grdDataGrid2.Columns.Add("saonbr", "SAO")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "saonbr"
+            colIndex = grdDataGrid2.Columns.Add("saonbr", "SAO")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "saonbr"
 
-            ColCount = grdDataGrid2.Columns.Add("starname", "Name")
-            grdDataGrid2.Columns(ColCount).DataPropertyName = "starname"
+            colIndex = grdDataGrid2.Columns.Add("starname", "Name")
+            grdDataGrid2.Columns(colIndex).DataPropertyName = "starname"
 
             grdDataGrid2.DataSource = varlist
 
