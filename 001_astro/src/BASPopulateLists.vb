@@ -474,12 +474,12 @@ End Module
             Me.decStr = Format(pdecDegs, "00") & ":" & Format(Math.Abs(pdecMins), "00")
 
             'Decimal values for sorting
-            calculatiions.HMStoDecimal(praHrs, praMins, 0, Me.ra)
+            calculations.HMStoDecimal(praHrs, praMins, 0, Me.ra)
             ' This call reads Me.dec, so the "+" check below must stay after it. The result
             ' reaches the property only if that HMStoDecimal parameter is ByRef. In that case VB
             ' copies the property into a temporary, passes it, and writes it back through the
             ' setter after the call.
-            calculatiions.HMStoDecimal(pdecDegs, pdecMins, 0, Me.dec)
+            calculations.HMStoDecimal(pdecDegs, pdecMins, 0, Me.dec)
 
             'Enhance String coordinates with sign (negative degrees print their own)
             If Me.dec >= 0 Then

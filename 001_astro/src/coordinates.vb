@@ -9,7 +9,7 @@ Public Class coordinates
     ''' </summary>
     Public Function JulianDay(ByVal pYear As Integer, ByVal pMonth As Integer, ByVal pDay As Double) As Double
         Dim mDJD As Double
-        Dim calc As New calculatiions
+        Dim calc As New calculations
         calc.CalcJulian(pDay, pMonth, pYear, mDJD, "Y")
         Return mDJD + 2415020
     End Function

@@ -20,7 +20,7 @@ Public Class frmPlanisphere
     Private mDraw As New drawConstObject
     Private mGraph As New drawGraphics
     Private mCoord As New coordinates
-    Private mCalc As New calculatiions
+    Private mCalc As New calculations
     Private mObjDesc As New ObjectDescription
     Private mNGC As New NGC
     Private mBmp As Bitmap

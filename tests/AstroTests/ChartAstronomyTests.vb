@@ -23,7 +23,7 @@ Public Class ChartAstronomyTests
 
     <Fact>
     Public Sub ConvertToGMT_EastAndWestOfGreenwichAcrossMidnight()
-        Dim calc As New calculatiions
+        Dim calc As New calculations
         Dim coord As New coordinates
         Dim h, mi, mo, d, y As Double
         Dim nd, pd As Boolean

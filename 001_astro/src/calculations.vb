@@ -1,4 +1,4 @@
-Public Class calculatiions
+Public Class calculations
     Public Function CalcDegrees(ByVal W As Double) As Double
         ' RADS agrees with 180/pi to about seven significant digits.
         CalcDegrees = W * RADS
