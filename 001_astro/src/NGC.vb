@@ -75,10 +75,10 @@ Public Class NGC
         ChkNGClFilter = True
 
         ' The match is on the exact code string. "-", "?", "PD" and any code not listed all depend
-        ' on NGCExludeUnknown: such objects are shown only when that setting is True.
+        ' on NGCExcludeUnknown: such objects are shown only when that setting is True.
         Select Case pType
             Case "-" ' unknown
-                If Not RegGlobals.NGCExludeUnknown Then
+                If Not RegGlobals.NGCExcludeUnknown Then
                     ChkNGClFilter = False
                 End If
 
@@ -98,7 +98,7 @@ Public Class NGC
                 End If
 
             Case "?" ' unknown
-                If Not RegGlobals.NGCExludeUnknown Then
+                If Not RegGlobals.NGCExcludeUnknown Then
                     ChkNGClFilter = False
                 End If
 
@@ -148,7 +148,7 @@ Public Class NGC
                 End If
 
             Case "PD" ' position doubtful
-                If Not RegGlobals.NGCExludeUnknown Then
+                If Not RegGlobals.NGCExcludeUnknown Then
                     ChkNGClFilter = False
                 End If
 
@@ -159,7 +159,7 @@ Public Class NGC
 
 
             Case Else
-                If Not RegGlobals.NGCExludeUnknown Then
+                If Not RegGlobals.NGCExcludeUnknown Then
                     ChkNGClFilter = False
                 End If
 
@@ -173,7 +173,7 @@ Public Class NGC
             End If
         End If
 
-        If Not RegGlobals.NGCVRenarkable Then
+        If Not RegGlobals.NGCVRemarkable Then
             If InStr(pNGCDesc, "!!") > 0 Then
                 ChkNGClFilter = False
             End If

@@ -51,11 +51,11 @@ Module ResourceGlobals
         RegGlobals.NGCOther = My.Settings.ShowOther
         RegGlobals.NGCOpen = My.Settings.ShowOpen
         RegGlobals.NGCPnebs = My.Settings.ShowPnebs
-        RegGlobals.NGCExludeUnknown = My.Settings.ShowExcludeUnknown
+        RegGlobals.NGCExcludeUnknown = My.Settings.ShowExcludeUnknown
         RegGlobals.NGCNebs = My.Settings.ShowNebs
         RegGlobals.NGCStars = My.Settings.ShowStars
         RegGlobals.NGCRemarkable = My.Settings.ShowRemarkable
-        RegGlobals.NGCVRenarkable = My.Settings.ShowVRemarkable
+        RegGlobals.NGCVRemarkable = My.Settings.ShowVRemarkable
         RegGlobals.NGCMagnificent = My.Settings.ShowMagnificent
 
         ' The same setting also fills PrefOptionACKAgenda above.

@@ -308,8 +308,8 @@ Public Class frmPlanisphere
             If chkConstShapes.Checked Then DrawConstFigures()
             If chkConstNames.Checked Then DrawConstNames()
             If chkStars.Checked Then DrawStars()
-            If chkMessier.Checked Then DrawMessierCaldwell(messier, "M", objectTYpe.messier, ObjectDescription.objectDescType.Messier)
-            If chkCaldwell.Checked Then DrawMessierCaldwell(caldwell, "C", objectTYpe.caldwell, ObjectDescription.objectDescType.Caldwell)
+            If chkMessier.Checked Then DrawMessierCaldwell(messier, "M", objectType.messier, ObjectDescription.objectDescType.Messier)
+            If chkCaldwell.Checked Then DrawMessierCaldwell(caldwell, "C", objectType.caldwell, ObjectDescription.objectDescType.Caldwell)
             If chkNGC.Checked Then DrawNGC()
             If chkPlanets.Checked Then DrawPlanets(mJD)
             If chkMoon.Checked Then DrawMoon(mJD, mYear, mMonth, mDay)
@@ -352,7 +352,7 @@ Public Class frmPlanisphere
         End If
     End Sub
 
-    Private Sub RecordObject(ByVal pX As Integer, ByVal pY As Integer, ByVal pType As objectTYpe, ByVal pDescType As ObjectDescription.objectDescType, _
+    Private Sub RecordObject(ByVal pX As Integer, ByVal pY As Integer, ByVal pType As objectType, ByVal pDescType As ObjectDescription.objectDescType, _
                              ByVal pIndex As Integer, ByVal pCode As String, ByVal pConst As String, ByVal pNotes As String, _
                              Optional ByVal pNGCType As String = "", Optional ByVal pNGCDesc As String = "")
         mObjDesc.SetDescription(pDescType, pIndex)
@@ -447,7 +447,7 @@ Public Class frmPlanisphere
                     If chkStarNames.Checked And stars.pos(i).Name <> "" And stars.pos(i).MagVisual <= STAR_NAME_MAG Then
                         mGraph.VALRILINPrintText(mBmp, stars.pos(i).Name, mXPos + LABEL_OFF, mYPos - LABEL_OFF, mDraw.chartObjectTextColour, My.Settings.font_StarNameFont)
                     End If
-                    RecordObject(mXPos, mYPos, objectTYpe.star, ObjectDescription.objectDescType.Star, i, stars.pos(i).PPM, "", stars.pos(i).Notes)
+                    RecordObject(mXPos, mYPos, objectType.star, ObjectDescription.objectDescType.Star, i, stars.pos(i).PPM, "", stars.pos(i).Notes)
                 End If
             Next
         Catch ex As Exception
@@ -458,7 +458,7 @@ Public Class frmPlanisphere
     ''' <summary>
     ''' Slots never filled have number 0 and are skipped.
     ''' </summary>
-    Private Sub DrawMessierCaldwell(ByVal pList() As stTypeMessierCaldwell, ByVal pPrefix As String, ByVal pType As objectTYpe, ByVal pDescType As ObjectDescription.objectDescType)
+    Private Sub DrawMessierCaldwell(ByVal pList() As stTypeMessierCaldwell, ByVal pPrefix As String, ByVal pType As objectType, ByVal pDescType As ObjectDescription.objectDescType)
         Dim i, mXPos, mYPos As Integer
         Try
             For i = 0 To UBound(pList)
@@ -481,7 +481,7 @@ Public Class frmPlanisphere
                     If mNGC.ChkNGClFilter(.desc, .Magnitude, .Diam, .Typ) AndAlso RaDecToXY(.Ra, .Dec, mXPos, mYPos) Then
                         mDraw.drawgSkyObject(If(.NGCorIC = "I", "IC", "NGC"), mXPos, mYPos, , .Typ)
                         mGraph.VALRILINPrintText(mBmp, .no, mXPos + LABEL_OFF, mYPos - LABEL_OFF, mDraw.chartObjectTextColour, RegGlobals.font_constellationObjectFont)
-                        RecordObject(mXPos, mYPos, objectTYpe.ngc, ObjectDescription.objectDescType.NGC, i, .no, .ConstCode, "", .Typ, .desc)
+                        RecordObject(mXPos, mYPos, objectType.ngc, ObjectDescription.objectDescType.NGC, i, .no, .ConstCode, "", .Typ, .desc)
                     End If
                 End With
             Next
@@ -502,7 +502,7 @@ Public Class frmPlanisphere
                 If RaDecToXY(planetData.Ra(i), planetData.Dec(i), mXPos, mYPos) Then
                     mDraw.drawgSkyObject("PLANET", mXPos, mYPos)
                     mGraph.VALRILINPrintText(mBmp, planetData.pname(i), mXPos + LABEL_OFF, mYPos - LABEL_OFF, mDraw.chartObjectTextColour, RegGlobals.font_constellationObjectFont)
-                    RecordObject(mXPos, mYPos, objectTYpe.planet, ObjectDescription.objectDescType.Planet, i, planetData.pname(i), "", "")
+                    RecordObject(mXPos, mYPos, objectType.planet, ObjectDescription.objectDescType.Planet, i, planetData.pname(i), "", "")
                 End If
             Next
         Catch ex As Exception
@@ -528,7 +528,7 @@ Public Class frmPlanisphere
                 decimalToHMS(mRa, d, m)
                 Dim mRaText As String = d.ToString("00") & ":" & m.ToString("00")
                 decimalToHMS(mDec, d, m)
-                ChartObjects.Add(New gAllChartObjectPositions With {.Xpos = mXPos, .YPos = mYPos, .type = objectTYpe.planet, .code = "Moon", _
+                ChartObjects.Add(New gAllChartObjectPositions With {.Xpos = mXPos, .YPos = mYPos, .type = objectType.planet, .code = "Moon", _
                     .description = "Moon, Phase: " & mPhase.ToString("##0") & "%", .RA = mRaText, _
                     .Dec = If(mDec < 0, "-", "+") & Math.Abs(d).ToString("00") & ":" & Math.Abs(m).ToString("00")})
             End If
@@ -560,7 +560,7 @@ Public Class frmPlanisphere
         Try
             mIndex = FindObjectAt(e.X, e.Y)
             If mIndex < 0 Then
-                CurrentObjectType = objectTYpe.noObject
+                CurrentObjectType = objectType.noObject
                 lblObject.Text = noObject
             Else
                 CurrentObjectType = ChartObjects(mIndex).type
@@ -568,8 +568,8 @@ Public Class frmPlanisphere
                 CurrentObjectConst = ChartObjects(mIndex).Constellation
                 CurrentObjectNotes = ChartObjects(mIndex).Notes
                 CurrentObjectDescription = ChartObjects(mIndex).description
-                CurrentObjectPositionn = "RA: " & ChartObjects(mIndex).RA & "   Dec: " & ChartObjects(mIndex).Dec
-                lblObject.Text = CurrentObjectDescription & "   " & CurrentObjectPositionn
+                CurrentObjectPosition = "RA: " & ChartObjects(mIndex).RA & "   Dec: " & ChartObjects(mIndex).Dec
+                lblObject.Text = CurrentObjectDescription & "   " & CurrentObjectPosition
             End If
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
@@ -594,13 +594,13 @@ Public Class frmPlanisphere
                 mText = .description & vbCrLf & "RA: " & .RA & "   Dec: " & .Dec
                 If .Constellation <> "" Then mText = mText & vbCrLf & "Constellation: " & .Constellation
                 Select Case .type
-                    Case objectTYpe.messier
+                    Case objectType.messier
                         mImage = mImages.getImage(.code, VALRILINImage.imageType.messier)
-                    Case objectTYpe.caldwell
+                    Case objectType.caldwell
                         mImage = mImages.getImage(.code, VALRILINImage.imageType.caldwell)
-                    Case objectTYpe.planet
+                    Case objectType.planet
                         mImage = mImages.getImage(.code, VALRILINImage.imageType.planet)
-                    Case objectTYpe.ngc
+                    Case objectType.ngc
                         mNGC.GetNGCDecodes(.ngcType, mTypeDecode, .ngcCodedDesc, mDescDecode)
                         mText = mText & vbCrLf & "Type: " & mTypeDecode
                         If mDescDecode <> "" Then mText = mText & vbCrLf & "Description: " & mDescDecode

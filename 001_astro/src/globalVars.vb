@@ -32,15 +32,15 @@ Public Class globalVars
     ''' With no type given, the constant takes Integer from its literal.
     ''' </summary>
     Public Const StarChartMouseProximity = 5
-    Public Shared CurrentObjectType As objectTYpe
+    Public Shared CurrentObjectType As objectType
     Public Shared CurrentObjectNbr As String
     Public Shared CurrentObjectConst As String
     Public Shared CurrentObjectNotes As String
     Public Shared CurrentObjectDescription As String
-    Public Shared CurrentObjectPositionn As String
+    Public Shared CurrentObjectPosition As String
 
     ''' <summary>
-    ''' This is display text only; objectTYpe.noObject is a separate enum member, always reached
+    ''' This is display text only; objectType.noObject is a separate enum member, always reached
     ''' through the enum name.
     ''' </summary>
     Public Const noObject As String = "No object currently under mouse pointer"
@@ -57,7 +57,7 @@ Public Class globalVars
 
     ''' <summary>
     ''' Values are explicit, so reordering members keeps their numbers. The order differs from
-    ''' objectTYpe (Star is 6 here, star is 3 there), so never cast one enum to the other.
+    ''' objectType (Star is 6 here, star is 3 there), so never cast one enum to the other.
     ''' </summary>
     Public Enum enumAgendaType As Integer
         Messier = 0
@@ -73,7 +73,7 @@ Public Class globalVars
     ''' Numbered implicitly from 0 in listed order; inserting a member renumbers every member after
     ''' it.
     ''' </summary>
-    Public Enum objectTYpe
+    Public Enum objectType
         noObject = 0
         messier
         caldwell
@@ -88,7 +88,7 @@ Public Class globalVars
         Dim description As String
         Dim RA As String
         Dim Dec As String
-        Dim type As objectTYpe
+        Dim type As objectType
         Dim code As String
         Dim Constellation As String
         Dim Notes As String
@@ -104,7 +104,7 @@ Public Class globalVars
     Public Structure stRegistryEntries
         Dim FirstUse As String  ' Y N  < needed to be read in before form field population >
         Dim ShowPlanisphereScreen As Boolean
-        Dim GVCSMag As Single
+        Dim GCVSMag As Single
         Dim GCVSAmplitude As Single
         Dim latitudeDegs As Integer
         Dim latitudeMins As Integer
@@ -141,11 +141,11 @@ Public Class globalVars
         Dim NGCOther As Boolean
         Dim NGCOpen As Boolean
         Dim NGCPnebs As Boolean
-        Dim NGCExludeUnknown As Boolean
+        Dim NGCExcludeUnknown As Boolean
         Dim NGCNebs As Boolean
         Dim NGCStars As Boolean
         Dim NGCRemarkable As Boolean
-        Dim NGCVRenarkable As Boolean
+        Dim NGCVRemarkable As Boolean
         Dim NGCMagnificent As Boolean
         Dim OptAgendaACK As String
 

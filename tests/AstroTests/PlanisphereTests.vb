@@ -63,7 +63,7 @@ Public Class PlanisphereTests
             Assert.True(n.ChkNGClFilter("!", 20, 0, "?"))
             .NGCFilterActive = "Y"
             .NGCGalaxies = True : .NGCOpen = True
-            .NGCRemarkable = True : .NGCVRenarkable = True : .NGCMagnificent = True
+            .NGCRemarkable = True : .NGCVRemarkable = True : .NGCMagnificent = True
             .NGCExcludeUnknownBrightness = False : .NGCExcludeUnknownSize = False
             .NGCBrightThreshold = 10 : .NGCSizeThreshold = 7
             ' Brightness: "M" keeps the brighter (smaller magnitudes), "L" the fainter
@@ -88,7 +88,7 @@ Public Class PlanisphereTests
             ' The marks: remarkable off hides "!", very remarkable off hides "!!" but not "!"
             .NGCRemarkable = False
             Assert.Equal({False, True}, {n.ChkNGClFilter("!, B, L", 10.5, 6, "OC"), n.ChkNGClFilter("B, L", 10.5, 6, "OC")})
-            .NGCRemarkable = True : .NGCVRenarkable = False
+            .NGCRemarkable = True : .NGCVRemarkable = False
             Assert.Equal({False, True}, {n.ChkNGClFilter("!!, B, L", 10.5, 6, "OC"), n.ChkNGClFilter("!, B, L", 10.5, 6, "OC")})
         End With
     End Sub
