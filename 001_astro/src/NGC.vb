@@ -5,14 +5,14 @@ Public Class NGC
     ''' False at once. Later tests (type, then the "!" marks) can only clear a True result, never
     ''' restore it.
     ''' </summary>
-    Public Function ChkNGClFilter(ByVal pNGCDesc As String, ByVal pMag As Single, ByVal pDiameter As Single, ByVal pType As String) As Boolean
+    Public Function ChkNGCFilter(ByVal pNGCDesc As String, ByVal pMag As Single, ByVal pDiameter As Single, ByVal pType As String) As Boolean
         ' *******************************************************************************************************************************************************
         ' do we include this object in the display list?
         ' *******************************************************************************************************************************************************
 
         If RegGlobals.NGCFilterActive = "N" Then
             ' An inactive filter shows every object, ignoring all the settings below.
-            ChkNGClFilter = True
+            ChkNGCFilter = True
             Exit Function
         End If
 
@@ -21,7 +21,7 @@ Public Class NGC
             ' A magnitude of exactly 0 means the brightness is unknown, so no threshold is applied
             ' to it.
             If RegGlobals.NGCExcludeUnknownBrightness Then
-                ChkNGClFilter = False
+                ChkNGCFilter = False
                 Exit Function
             End If
         Else
@@ -31,13 +31,13 @@ Public Class NGC
             If RegGlobals.NGCBrightDirection = "L" Then
                 ' large to small
                 If pMag < RegGlobals.NGCBrightThreshold Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                     Exit Function
                 End If
             Else
                 ' small to large
                 If pMag > RegGlobals.NGCBrightThreshold Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                     Exit Function
                 End If
             End If
@@ -49,7 +49,7 @@ Public Class NGC
             ' A diameter of exactly 0 means the size is unknown, and it follows the same rule as
             ' magnitude 0.
             If RegGlobals.NGCExcludeUnknownSize Then
-                ChkNGClFilter = False
+                ChkNGCFilter = False
                 Exit Function
             End If
 
@@ -57,14 +57,14 @@ Public Class NGC
             If RegGlobals.NGCSizeDirection = "L" Then
                 ' large to small
                 If pDiameter < RegGlobals.NGCSizeThreshold Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                     Exit Function
                 End If
 
             Else
                 ' small to large
                 If pDiameter > RegGlobals.NGCSizeThreshold Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                     Exit Function
                 End If
 
@@ -72,95 +72,95 @@ Public Class NGC
         End If
 
         ' Set here because the type checks below only ever set the result to False.
-        ChkNGClFilter = True
+        ChkNGCFilter = True
 
         ' The match is on the exact code string. "-", "?", "PD" and any code not listed all depend
         ' on NGCExcludeUnknown: such objects are shown only when that setting is True.
         Select Case pType
             Case "-" ' unknown
                 If Not RegGlobals.NGCExcludeUnknown Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "*" ' star
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "***" ' 3 stars
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "*?" ' possible star(s)
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "?" ' unknown
                 If Not RegGlobals.NGCExcludeUnknown Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "AST" ' asterism
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "C+N" ' cluster with nebulosity
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "D*" ' double star
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "D*?" ' double star
                 If Not RegGlobals.NGCStars Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "GB" ' bright nebulosity
                 If Not RegGlobals.NGCGlobs Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "GX" ' galaxy
                 If Not RegGlobals.NGCGalaxies Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "KT" ' knot
                 If Not RegGlobals.NGCNebs Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "NB" ' nebulosity
                 If Not RegGlobals.NGCNebs Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "OC" ' open cluster
                 If Not RegGlobals.NGCOpen Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "PD" ' position doubtful
                 If Not RegGlobals.NGCExcludeUnknown Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
             Case "PL" ' plantary nebula
                 If Not RegGlobals.NGCPnebs Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
 
             Case Else
                 If Not RegGlobals.NGCExcludeUnknown Then
-                    ChkNGClFilter = False
+                    ChkNGCFilter = False
                 End If
 
         End Select
@@ -169,19 +169,19 @@ Public Class NGC
         ' hidden if any of these three settings is off.
         If Not RegGlobals.NGCRemarkable Then
             If InStr(pNGCDesc, "!") > 0 Then
-                ChkNGClFilter = False
+                ChkNGCFilter = False
             End If
         End If
 
         If Not RegGlobals.NGCVRemarkable Then
             If InStr(pNGCDesc, "!!") > 0 Then
-                ChkNGClFilter = False
+                ChkNGCFilter = False
             End If
         End If
 
         If Not RegGlobals.NGCMagnificent Then
             If InStr(pNGCDesc, "!!!") > 0 Then
-                ChkNGClFilter = False
+                ChkNGCFilter = False
             End If
         End If
 

@@ -478,7 +478,7 @@ Public Class frmPlanisphere
         Try
             For i = 0 To globalVars.NGC.Total - 1
                 With globalVars.NGC.pos(i)
-                    If mNGC.ChkNGClFilter(.desc, .Magnitude, .Diam, .Typ) AndAlso RaDecToXY(.Ra, .Dec, mXPos, mYPos) Then
+                    If mNGC.ChkNGCFilter(.desc, .Magnitude, .Diam, .Typ) AndAlso RaDecToXY(.Ra, .Dec, mXPos, mYPos) Then
                         mDraw.drawgSkyObject(If(.NGCorIC = "I", "IC", "NGC"), mXPos, mYPos, , .Typ)
                         mGraph.VALRILINPrintText(mBmp, .no, mXPos + LABEL_OFF, mYPos - LABEL_OFF, mDraw.chartObjectTextColour, RegGlobals.font_constellationObjectFont)
                         RecordObject(mXPos, mYPos, objectType.ngc, ObjectDescription.objectDescType.NGC, i, .no, .ConstCode, "", .Typ, .desc)

@@ -60,7 +60,7 @@ Public Class PlanisphereTests
         Dim n As New NGC
         With globalVars.RegGlobals
             .NGCFilterActive = "N"
-            Assert.True(n.ChkNGClFilter("!", 20, 0, "?"))
+            Assert.True(n.ChkNGCFilter("!", 20, 0, "?"))
             .NGCFilterActive = "Y"
             .NGCGalaxies = True : .NGCOpen = True
             .NGCRemarkable = True : .NGCVRemarkable = True : .NGCMagnificent = True
@@ -68,28 +68,28 @@ Public Class PlanisphereTests
             .NGCBrightThreshold = 10 : .NGCSizeThreshold = 7
             ' Brightness: "M" keeps the brighter (smaller magnitudes), "L" the fainter
             .NGCBrightDirection = "M" : .NGCSizeDirection = "L"
-            Assert.Equal({True, False}, {n.ChkNGClFilter("", 9.5, 8, "GX"), n.ChkNGClFilter("", 10.5, 8, "GX")})
+            Assert.Equal({True, False}, {n.ChkNGCFilter("", 9.5, 8, "GX"), n.ChkNGCFilter("", 10.5, 8, "GX")})
             .NGCBrightDirection = "L"
-            Assert.Equal({False, True}, {n.ChkNGClFilter("", 9.5, 8, "GX"), n.ChkNGClFilter("", 10.5, 8, "GX")})
+            Assert.Equal({False, True}, {n.ChkNGCFilter("", 9.5, 8, "GX"), n.ChkNGCFilter("", 10.5, 8, "GX")})
             ' Size: "L" keeps the larger, "S" the smaller
-            Assert.Equal({True, False}, {n.ChkNGClFilter("", 10.5, 8, "GX"), n.ChkNGClFilter("", 10.5, 6, "GX")})
+            Assert.Equal({True, False}, {n.ChkNGCFilter("", 10.5, 8, "GX"), n.ChkNGCFilter("", 10.5, 6, "GX")})
             .NGCSizeDirection = "S"
-            Assert.Equal({False, True}, {n.ChkNGClFilter("", 10.5, 8, "GX"), n.ChkNGClFilter("", 10.5, 6, "GX")})
+            Assert.Equal({False, True}, {n.ChkNGCFilter("", 10.5, 8, "GX"), n.ChkNGCFilter("", 10.5, 6, "GX")})
             ' Unknown (0) magnitude and size pass the thresholds unless excluded
-            Assert.True(n.ChkNGClFilter("", 0, 0, "GX"))
+            Assert.True(n.ChkNGCFilter("", 0, 0, "GX"))
             .NGCExcludeUnknownBrightness = True
-            Assert.False(n.ChkNGClFilter("", 0, 6, "GX"))
+            Assert.False(n.ChkNGCFilter("", 0, 6, "GX"))
             .NGCExcludeUnknownBrightness = False : .NGCExcludeUnknownSize = True
-            Assert.False(n.ChkNGClFilter("", 10.5, 0, "GX"))
+            Assert.False(n.ChkNGCFilter("", 10.5, 0, "GX"))
             .NGCExcludeUnknownSize = False
             ' A type switched off
             .NGCGalaxies = False
-            Assert.Equal({False, True}, {n.ChkNGClFilter("", 10.5, 6, "GX"), n.ChkNGClFilter("", 10.5, 6, "OC")})
+            Assert.Equal({False, True}, {n.ChkNGCFilter("", 10.5, 6, "GX"), n.ChkNGCFilter("", 10.5, 6, "OC")})
             ' The marks: remarkable off hides "!", very remarkable off hides "!!" but not "!"
             .NGCRemarkable = False
-            Assert.Equal({False, True}, {n.ChkNGClFilter("!, B, L", 10.5, 6, "OC"), n.ChkNGClFilter("B, L", 10.5, 6, "OC")})
+            Assert.Equal({False, True}, {n.ChkNGCFilter("!, B, L", 10.5, 6, "OC"), n.ChkNGCFilter("B, L", 10.5, 6, "OC")})
             .NGCRemarkable = True : .NGCVRemarkable = False
-            Assert.Equal({False, True}, {n.ChkNGClFilter("!!, B, L", 10.5, 6, "OC"), n.ChkNGClFilter("!, B, L", 10.5, 6, "OC")})
+            Assert.Equal({False, True}, {n.ChkNGCFilter("!!, B, L", 10.5, 6, "OC"), n.ChkNGCFilter("!, B, L", 10.5, 6, "OC")})
         End With
     End Sub
 
