@@ -54,7 +54,7 @@ Public Class drawConstObject
 
     Public Enum deepSkyDrawType As Integer
         openCluster = 0
-        globClutser = 1
+        globCluster = 1
         planetNeb = 2
         diffuseNeb = 3
         galaxy = 4
@@ -242,7 +242,7 @@ Public Class drawConstObject
             Case "G", "G-E", "G-E", "G-I", "G-L", "G-S", "GAL", "SG", "IG", "EG"
                 drawgDeepSky(deepSkyDrawType.galaxy, px, py)
             Case "GC"
-                drawgDeepSky(deepSkyDrawType.globClutser, px, py)
+                drawgDeepSky(deepSkyDrawType.globCluster, px, py)
             Case "OC"
                 drawgDeepSky(deepSkyDrawType.openCluster, px, py)
             Case "PN", "PN?", "BN", "DF"
@@ -271,7 +271,7 @@ Public Class drawConstObject
                         Case "D*?"
                             drawgStar(6, px, py)
                         Case "GB"
-                            drawgDeepSky(deepSkyDrawType.globClutser, px, py)
+                            drawgDeepSky(deepSkyDrawType.globCluster, px, py)
                         Case "GX"
                             drawgDeepSky(deepSkyDrawType.galaxy, px, py)
                         Case "KT"
@@ -314,7 +314,7 @@ Public Class drawConstObject
                 offSetX = galaxyBmp.Width / 2
                 offSetY = galaxyBmp.Height / 2
                 gObject.DrawImage(galaxyBmp, (pX - offSetX), (pY - offSetY))
-            Case deepSkyDrawType.globClutser
+            Case deepSkyDrawType.globCluster
                 offSetX = globClusterbmp.Width / 2
                 offSetY = globClusterbmp.Height / 2
                 gObject.DrawImage(globClusterbmp, (pX - offSetX), (pY - offSetY))

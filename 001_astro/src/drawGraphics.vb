@@ -117,7 +117,7 @@ Public Class drawGraphics
     ''' Here xc and yc are the top-left corner of the bounding box, not the centre. Height comes
     ''' before width in the parameter list.
     ''' </summary>
-    Public Sub VALRILINDrawElipse(ByVal bmp As Bitmap, ByVal xc As Integer, ByVal yc As Integer, ByVal height As Integer, ByVal width As Integer, ByVal colour As Color)
+    Public Sub VALRILINDrawEllipse(ByVal bmp As Bitmap, ByVal xc As Integer, ByVal yc As Integer, ByVal height As Integer, ByVal width As Integer, ByVal colour As Color)
         Dim g As Graphics
         g = Graphics.FromImage(bmp)
         Dim drawPen As Pen = New Pen(colour)
@@ -126,7 +126,7 @@ Public Class drawGraphics
         g.Dispose()
     End Sub
 
-    Public Sub VALRILINFillElipse(ByVal bmp As Bitmap, ByVal xc As Integer, ByVal yc As Integer, ByVal height As Integer, ByVal width As Integer, ByVal colour As Color)
+    Public Sub VALRILINFillEllipse(ByVal bmp As Bitmap, ByVal xc As Integer, ByVal yc As Integer, ByVal height As Integer, ByVal width As Integer, ByVal colour As Color)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim aBrush As New SolidBrush(colour)
         g.FillEllipse(aBrush, xc, yc, width, height)
