@@ -64,7 +64,7 @@ Module BASPopulateLists
 
         Dim mDRow As DataRow
         Dim mTable As DataTable = New DataTable
-        Dim mBrightesStarlist As BrightestStarsList
+        Dim mBrightestStarlist As BrightestStarsList
         Dim mListofBrightestStars As List(Of BrightestStarsList) = New List(Of BrightestStarsList)
 
         mTable = basSQLGetAllTableData.GetAllBrightestStarsAsDataTable()
@@ -74,7 +74,7 @@ Module BASPopulateLists
             ' Appending "" turns a DBNull field into an empty string, so name and remarks may be
             ' NULL. Every other column here is cast directly and throws InvalidCastException if it
             ' is NULL.
-            mBrightesStarlist = New BrightestStarsList(mDRow("name") & "", _
+            mBrightestStarlist = New BrightestStarsList(mDRow("name") & "", _
                                                         CType(mDRow("const_code"), String), _
                                                         CType(mDRow("V"), Single), _
                                                         CType(mDRow("letter"), String), _
@@ -84,7 +84,7 @@ Module BASPopulateLists
                                                         CType(mDRow("ra_mins"), Single), _
                                                         CType(mDRow("dec_degs"), Integer), _
                                                         CType(mDRow("dec_mins"), Integer))
-            mListofBrightestStars.Add(mBrightesStarlist)
+            mListofBrightestStars.Add(mBrightestStarlist)
 
         Next
 
