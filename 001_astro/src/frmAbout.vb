@@ -19,7 +19,7 @@ Public Class frmAbout
 
     Private Sub frmAbout_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try

@@ -20,7 +20,7 @@ Public Class frmBrightestStars
         ' FormClosed fires however the screen is closed, so the MDI logo is restored on every
         ' route out.
         Try
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try

@@ -16,7 +16,7 @@ Public Class frmConstObjectsList
 
     Private Sub frmConstObjectsList_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             UtlErr(ex.Message, MethodInfo.GetCurrentMethod().Name)
         End Try

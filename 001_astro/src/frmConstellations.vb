@@ -19,7 +19,7 @@ Public Class frmConstellations
         Handles Me.FormClosed
         Try
             ' This runs for every way the screen can close, so the MDI logo always comes back.
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try

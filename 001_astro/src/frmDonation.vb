@@ -28,7 +28,7 @@ Public Class frmDonation
 
     Private Sub frmDonation_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try

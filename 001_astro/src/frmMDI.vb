@@ -148,10 +148,10 @@ Public Class frmMDI
         Try
             ' Main runs InitGlobals first, because everything after it reads RegGlobals.
             Main()
-            DrawGradiantBackgroundImage()                           ' Colour in the mdi back
+            DrawGradientBackgroundImage()                           ' Colour in the mdi back
             Me.Refresh()
             centreLogoPanel()                                       ' Mdi logo page in the middle
-            ' Displaying any form hides the logo. RestablishMDILogo shows it again once only this
+            ' Displaying any form hides the logo. ReestablishMDILogo shows it again once only this
             ' form is open.
             LogoPanel.Visible = True                                ' Only visible on statrup
 
@@ -204,7 +204,7 @@ Public Class frmMDI
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
     End Sub
-    Public Sub DrawGradiantBackgroundImage()
+    Public Sub DrawGradientBackgroundImage()
         '****************************************************************************
         'Purpose: Set up background of Parent MDI only gradually from blue to black
         '****************************************************************************
@@ -360,7 +360,7 @@ Public Class frmMDI
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
     End Sub
-    Public Sub RestablishMDILogo()
+    Public Sub ReestablishMDILogo()
         ' Restore logo panel if no child forms open.
         Try
             ' One shown form means only this MDI parent is left.

@@ -20,7 +20,7 @@ Public Class frmPPMStars
         Handles MyBase.FormClosed
         Try
             ' A failure here is reported, but the form still closes.
-            My.Forms.frmMDI.RestablishMDILogo()
+            My.Forms.frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             messaging.UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Try

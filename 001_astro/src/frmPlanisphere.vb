@@ -52,7 +52,7 @@ Public Class frmPlanisphere
         Try
             ' The item popup belongs to this chart, and while it is open the logo stays hidden.
             If Application.OpenForms.OfType(Of frmItemInfoPopup).Any Then frmItemInfoPopup.Close()
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             UtlErr(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try

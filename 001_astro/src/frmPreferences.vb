@@ -19,7 +19,7 @@ Public Class frmPreferences
             InitGlobals()                                       ' Globals from the saved settings
             frmMDI.ShowMDITodaysSunAndMoon(Today)
             frmMDI.ShowMDILocationTimeConfig()
-            frmMDI.DrawGradiantBackgroundImage()
+            frmMDI.DrawGradientBackgroundImage()
             Call KeyExit()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
@@ -39,7 +39,7 @@ Public Class frmPreferences
             ' Back to the saved values: after OK they are the ones just saved, otherwise the
             ' grid's edits are dropped.
             My.Settings.Reload()
-            frmMDI.RestablishMDILogo()
+            frmMDI.ReestablishMDILogo()
         Catch ex As Exception
             Call UtlErr(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try
