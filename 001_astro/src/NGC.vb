@@ -199,7 +199,6 @@ Public Class NGC
         Dim ix As Byte
         Dim jx As Byte
         Dim kx As Byte
-        Dim tempstring As String
         Dim found As Boolean
         ' Holds at most 101 tokens. Column 0 is the token and column 1 is the separator written
         ' after its decoded text.
@@ -251,7 +250,6 @@ Public Class NGC
             GoTo ok
         End If
         j = 0
-        tempstring = ""
         For ix = 0 To UBound(words)
 
             subwords = Split(words(ix), " ")
@@ -267,7 +265,6 @@ Public Class NGC
                     decodes(j, 1) = ", "
 
                 End If
-                tempstring = tempstring & decodes(j, 0) & "|"
                 j += 1
 
             Else
@@ -275,7 +272,6 @@ Public Class NGC
                     If subwords(kx) <> "" Then
                         decodes(j, 0) = subwords(kx)
                         decodes(j, 1) = " "
-                        tempstring = tempstring & decodes(j, 0) & "|"
                         j += 1
                     End If
                 Next kx
