@@ -14,22 +14,22 @@ Public Class Help
 
     Public Sub InvokeGarvaTiaWebSite()
 
-        On Error GoTo L0
+        On Error GoTo ErrHandler
         ' A failure to start the process is reported by UtlErr and not rethrown to the caller.
         Process.Start("www.starchartmaker.example", 1)
         Exit Sub
 
-L0:     messaging.UtlErr(Err.Description, "InvokeGarvaTiaWebSite")
+ErrHandler: messaging.UtlErr(Err.Description, "InvokeGarvaTiaWebSite")
         Exit Sub
     End Sub
 
     Public Sub InvokePlanisphereHelp()
 
-        On Error GoTo L0
+        On Error GoTo ErrHandler
         Process.Start("www.starchartmaker.example/onlineHelp/AWBplanispherev100", 1)
         Exit Sub
 
-L0:     messaging.UtlErr(Err.Description, "InvokePlanisphereHelp")
+ErrHandler: messaging.UtlErr(Err.Description, "InvokePlanisphereHelp")
         Exit Sub
     End Sub
 

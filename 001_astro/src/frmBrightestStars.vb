@@ -31,7 +31,7 @@ Public Class frmBrightestStars
          e As System.EventArgs) _
          Handles Me.Load
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrHandler
         ' The designer sets StartPosition to Manual, so placement rests entirely on this call.
         frmMDI.utlCenterForm(Me, True)
 
@@ -39,7 +39,7 @@ Public Class frmBrightestStars
 
         Exit Sub
 
-Err_Renamed:
+ErrHandler:
         ' Reports under the fixed label "Form_Load", not the reflected method name the other
         ' handlers pass.
         Call UtlErr(Err.Description, "Form_Load")

@@ -28,8 +28,9 @@ Public Class frmPPMStars
 
     Private Sub frmPPMStars_Load(sender As Object, e As System.EventArgs) _
         Handles MyBase.Load
-        ' Any error while centering or populating jumps to L0 and is reported under "Form_Load".
-        On Error GoTo L0
+        ' Any error while centering or populating jumps to ErrHandler and is reported under
+        ' "Form_Load".
+        On Error GoTo ErrHandler
 
         My.Forms.frmMDI.utlCenterForm(Me, True)
         PopulateGrid()
@@ -37,7 +38,7 @@ Public Class frmPPMStars
 
         Exit Sub
 
-L0:
+ErrHandler:
         messaging.UtlErr(Err().Description, "Form_Load")
     End Sub
 
