@@ -56,7 +56,7 @@ Public Class PlanisphereTests
     End Sub
 
     <Fact>
-    Public Sub ChkNGClFilter_FilterOffDirectionsUnknownsTypesAndMarks()
+    Public Sub ChkNGCFilter_FilterOffDirectionsUnknownsTypesAndMarks()
         Dim n As New NGC
         With globalVars.RegGlobals
             .NGCFilterActive = "N"
